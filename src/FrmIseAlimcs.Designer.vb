@@ -1,0 +1,56 @@
+Partial Class FrmIseAlim
+    Inherits DevExpress.XtraBars.Ribbon.RibbonForm
+
+    Friend WithEvents GridOGRIL As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridOGRBASTAR As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridOGRBITTAR As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridOGRNOTORT As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridBECERIACIK As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents txtEhliyetSinifi As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtKanGurubu As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtAdayId As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtdtDogumTarihi As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtBasvurlanDepartman As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents BarButtonItem3 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem4 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents txtODurumuSehir As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents secNotOrt As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents GridColumn6 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents secSertifikaSil As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
+    Friend WithEvents GridColumn7 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents secBaglantiSil As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
+    Friend WithEvents GridColumn8 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents secReferansSil As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
+    Friend WithEvents GridColumn9 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents secTecrubeSil As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
+    Friend WithEvents GridColumn10 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents secEgitimSil As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
+    Friend WithEvents GridColumn11 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents secYabanciDilSil As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
+    Friend WithEvents GridColumn12 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents secBeceriSil As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
+    Friend WithEvents BarButtonItem5 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem6 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents secDerece As DevExpress.XtraEditors.Repository.RepositoryItemGridLookUpEdit
+    Friend WithEvents RepositoryItemGridLookUpEdit1View As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents secOkuYaz As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents GroupControl15 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents GridControl3 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView3 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridColumn13 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn14 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn22 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn24 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents secDokuman As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
+    Friend WithEvents GridColumn15 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents secDokuman2 As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
+    Friend WithEvents GridColumn56 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn17 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn16 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemCheckEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents BarButtonItem7 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtAdresilce As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtResim As DevExpress.XtraEditors.Controls.ImageSlider
+End Class
