@@ -540,6 +540,7 @@ Partial Public Class FrmIseAlim
                 For Each sec As String In op.FileNames
                     txtResim.Images.Add(Image.FromFile(sec))
                 Next
+                btnFotoSil.Enabled = True
             End If
 
         Catch ex As Exception

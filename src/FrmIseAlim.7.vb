@@ -24,7 +24,7 @@ Partial Public Class FrmIseAlim
         End Try
     End Sub
 
-    Private Sub secYabanciDilSil_Click(sender As Object, e As EventArgs) Handles secYabanciDilSil.Click
+    Private Sub secYabanciDilSil_Click(sender As Object, e As EventArgs)
         Try
             ' Rows are removed only when the answer is OK; any other answer leaves the grid as it
             ' is. Every selected row goes, not only the focused one.
