@@ -1,4 +1,3 @@
-Imports System.Drawing.Printing
 Imports ObredexCommon
 Imports ObredexCommon.Obredex.Enums.Design
 
@@ -6,7 +5,8 @@ Namespace ObredexForms
     ''' <summary>
     ''' Lists the print designs of a module and previews the chosen one for a record.
     ''' Stand-in for the original report designer, which is a renderer and is not rebuilt here: the
-    ''' design is printed as a plain list of each field's name and value in a WinForms print preview.
+    ''' design is drawn as a plain list of each field's name and value on A4 pages in a preview form
+    ''' (Mono's own print preview needs an installed printer).
     ''' </summary>
     Public Class FrmListDizaynTip
         Inherits DevExpress.XtraEditors.XtraForm
@@ -49,24 +49,34 @@ Namespace ObredexForms
                     Satirlar.Add(kolon.ColumnName & ": " & satir(kolon).ToString)
                 Next
             Next
-            Dim belge As New PrintDocument With {.DocumentName = dizayn(0)}
-            Dim sira = 0
-            AddHandler belge.BeginPrint, Sub() sira = 0
-            AddHandler belge.PrintPage,
-                Sub(s, e)
-                    Using yazi As New Font("Arial", 10)
-                        Dim y As Single = e.MarginBounds.Top
-                        While sira < Satirlar.Count AndAlso y + yazi.GetHeight(e.Graphics) <= e.MarginBounds.Bottom
-                            e.Graphics.DrawString(Satirlar(sira), yazi, Brushes.Black, e.MarginBounds.Left, y)
-                            y += yazi.GetHeight(e.Graphics)
-                            sira += 1
-                        End While
-                    End Using
-                    e.HasMorePages = sira < Satirlar.Count
-                End Sub
-            Using onizleme As New PrintPreviewDialog With {.Document = belge, .Width = 800, .Height = 900}
+            Using onizleme As New Form With {.Text = "Baskı Önizleme - " & dizayn(0), .Size = New Size(860, 900), .StartPosition = FormStartPosition.CenterScreen}
+                Dim sayfalar As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoScroll = True, .FlowDirection = FlowDirection.TopDown, .WrapContents = False, .BackColor = Color.Gray}
+                For Each sayfa In Sayfala()
+                    sayfalar.Controls.Add(New PictureBox With {.Image = sayfa, .Size = sayfa.Size, .Margin = New Padding(12)})
+                Next
+                onizleme.Controls.Add(sayfalar)
                 onizleme.ShowDialog(Me)
             End Using
         End Sub
+
+        ''' <summary>Draws the lines on A4 pages (96 dpi) with 60 px margins.</summary>
+        Private Function Sayfala() As List(Of Bitmap)
+            Dim sayfalar As New List(Of Bitmap)
+            Using yazi As New Font("Arial", 10)
+                Dim satirBoyu = yazi.Height + 2
+                Dim sayfaBasina = (1123 - 120) \ satirBoyu
+                For ilk = 0 To Satirlar.Count - 1 Step sayfaBasina
+                    Dim sayfa As New Bitmap(794, 1123)
+                    Using g = Graphics.FromImage(sayfa)
+                        g.Clear(Color.White)
+                        For i = ilk To Math.Min(ilk + sayfaBasina, Satirlar.Count) - 1
+                            g.DrawString(Satirlar(i), yazi, Brushes.Black, 60, 60 + (i - ilk) * satirBoyu)
+                        Next
+                    End Using
+                    sayfalar.Add(sayfa)
+                Next
+            End Using
+            Return sayfalar
+        End Function
     End Class
 End Namespace
