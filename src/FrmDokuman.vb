@@ -16,9 +16,9 @@ Public Class FrmDokuman
         InitializeComponent()
         Text = dosyaAciklama
         AdayId = _adayId
-        DosyaKod = dosyaKod
+        Me.DosyaKod = dosyaKod
         Me.GecerlilikGun = CInt(Val(gecerlilikGun))
-        Kart = kart
+        Me.Kart = kart
         dtListe.Columns.Add("DOKID", GetType(Integer))
         dtListe.Columns.Add("DOKACIKLAMA", GetType(String))
         dtListe.Columns.Add("DOKEKLEMETAR", GetType(Date))

@@ -493,10 +493,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return GetRowCellValue(FocusedRowHandle, fieldName)
         End Function
 
-        ''' <summary>Deletes the focused (selected) row from the data table.</summary>
+        ''' <summary>Removes the focused (selected) row from the data table.</summary>
         Public Sub DeleteSelectedRows()
             Dim handle = FocusedRowHandle, rows = DataRows()
-            If handle >= 0 AndAlso handle < rows.Count Then rows(handle).Delete()
+            If handle >= 0 AndAlso handle < rows.Count Then rows(handle).Table.Rows.Remove(rows(handle))
         End Sub
 
         ''' <summary>Focuses the new-row line, ready for the user to type a row.</summary>
