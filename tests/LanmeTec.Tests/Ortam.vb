@@ -67,6 +67,7 @@ End Class
 Public Class Kullanici
     Public ReadOnly Mesajlar As New List(Of String)
     Private ReadOnly Cevaplar As New Queue(Of String)
+    Private ReadOnly Formlar As New List(Of KeyValuePair(Of Type, Action(Of Form)))
 
     Public Sub New(ParamArray cevaplar As String())
         For Each c In cevaplar
@@ -78,6 +79,12 @@ Public Class Kullanici
         Dim k As New Kullanici(cevaplar)
         k.Calistir(islem)
         Return k.Mesajlar
+    End Function
+
+    ''' <summary>When a form of type T is shown (a modal one too), islem acts on it once, as a user would.</summary>
+    Public Function Form(Of T As Form)(islem As Action(Of T)) As Kullanici
+        Formlar.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) islem(CType(f, T))))
+        Return Me
     End Function
 
     Public Sub Calistir(islem As Action)
@@ -93,6 +100,13 @@ Public Class Kullanici
     End Sub
 
     Private Sub Cevapla()
+        For Each bekleyen In Formlar.ToList()
+            Dim frm = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) bekleyen.Key.IsInstanceOfType(f) AndAlso f.Visible)
+            If frm IsNot Nothing Then
+                Formlar.Remove(bekleyen)
+                bekleyen.Value(frm)
+            End If
+        Next
         Dim tip = GetType(MessageBox).GetNestedType("MessageBoxForm", BindingFlags.NonPublic)
         For Each frm In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType() Is tip AndAlso f.Visible).ToList()
             Mesajlar.Add(CStr(tip.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm)))
