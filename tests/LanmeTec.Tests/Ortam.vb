@@ -104,7 +104,7 @@ Public Class Kullanici
             Dim frm = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) bekleyen.Key.IsInstanceOfType(f) AndAlso f.Visible)
             If frm IsNot Nothing Then
                 Formlar.Remove(bekleyen)
-                bekleyen.Value(frm)
+                bekleyen.Value.Invoke(frm)
             End If
         Next
         Dim tip = GetType(MessageBox).GetNestedType("MessageBoxForm", BindingFlags.NonPublic)
