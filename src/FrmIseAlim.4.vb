@@ -242,7 +242,7 @@ Partial Public Class FrmIseAlim
 			' The phone number is the duplicate key; the text comparison is exact, with no
 			' trimming, so spacing differences count as different numbers.
 			For i As Integer = 0 To dtReferans.Rows.Count - 1
-				If txtReferansTelefonNo.Text = dtReferans(i)("REFTELNO").ToString() Then
+				If i <> SecimReferans AndAlso txtReferansTelefonNo.Text = dtReferans(i)("REFTELNO").ToString() Then
 					Msg.Mesaj("Referans Daha Önce Eklenmiş..", True)
 					Exit Sub
 				End If

@@ -404,6 +404,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 c._visibleIndex = i
                 c._width = shown(i).Width
             Next
+            ' With ColumnAutoWidth the columns keep filling the grid after the user's change, so the
+            ' widths shown are the ones a restored layout shows.
+            ApplyWidths()
         End Sub
 
         ' The header's right-click menu: ticks show or hide columns.
