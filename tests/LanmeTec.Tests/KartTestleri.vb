@@ -18,17 +18,6 @@ Public Class KartTestleri
     End Sub
 
 #Region "Kullanıcının elleri"
-    ''' <summary>A new card, as the program starts it (no message may show).</summary>
-    Private Shared Function YeniKart() As FrmIseAlim
-        Dim frm As New FrmIseAlim()
-        Assert.Empty(Kullanici.Yap(Sub()
-                                       frm.Yeni()
-                                       frm.Show()
-                                       Application.DoEvents()
-                                   End Sub))
-        Return frm
-    End Function
-
     Private Shared Sub Aday(frm As FrmIseAlim, adi As String)
         frm.txtAdi.Text = adi
         frm.txtSoyadi.Text = "Yılmaz"
@@ -45,13 +34,6 @@ Public Class KartTestleri
     Private Shared Function Kaydet(frm As FrmIseAlim, ParamArray cevaplar As String()) As List(Of String)
         Return Kullanici.Yap(Sub() frm.BarButtonItem1.PerformClick(), cevaplar)
     End Function
-
-    ''' <summary>Double-clicks row satir of the grid.</summary>
-    Private Shared Sub CiftTikla(grid As GridControl, satir As Integer)
-        CType(grid.MainView, GridView).FocusedRowHandle = satir
-        Dim g = CType(grid.Controls(0), DataGridView)
-        GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(0, satir)})
-    End Sub
 
     ''' <summary>Clicks the delete button of row satir (it asks first).</summary>
     Private Shared Sub SatirSil(view As GridView, sil As RepositoryItemButtonEdit, satir As Integer)
@@ -326,11 +308,8 @@ Public Class KartTestleri
 
             ' Liste opens the list as a picker; double-clicking the candidate's row loads it.
             frm2 = YeniKart()
-            Dim kul = New Kullanici().Form(Of FrmListAday)(
-                Sub(liste) CiftTikla(liste.GridControl1, Enumerable.Range(0, liste.GridView1.DataRowCount).First(Function(i) Yaz(liste.GridView1.GetRowCellValue(i, "ADAYID")) = id)))
-            kul.Calistir(Sub() frm2.BarButtonItem5.PerformClick())
-
-            Assert.Empty(kul.Mesajlar)
+            Assert.Empty(Ekran.Yap(Sub() frm2.BarButtonItem5.PerformClick(), {}, Pencere(Of FrmListAday)(
+                Sub(liste) CiftTikla(liste.GridControl1, Enumerable.Range(0, liste.GridView1.DataRowCount).First(Function(i) Yaz(liste.GridView1.GetRowCellValue(i, "ADAYID")) = id)))))
             Assert.Equal(id, frm2.txtAdayId.Text)
             Assert.Equal("Listeden|Yılmaz|1990-05-17|2024-03-01|2026-06-30", String.Join("|", frm2.txtAdi.Text, frm2.txtSoyadi.Text,
                          Yaz(frm2.txtdtDogumTarihi.EditValue), Yaz(frm2.txtBasvuruTarihi.EditValue), Yaz(frm2.txtTecilTarihi.EditValue)))

@@ -52,6 +52,7 @@ Public Class Ortam
         SqlClient.SqlConnection.ClearAllPools()
         Sunucu.Kill()
         Sunucu.WaitForExit()
+        IO.Directory.Delete(Klasor, True)
     End Sub
 End Class
 
@@ -67,7 +68,6 @@ End Class
 Public Class Kullanici
     Public ReadOnly Mesajlar As New List(Of String)
     Private ReadOnly Cevaplar As New Queue(Of String)
-    Private ReadOnly Formlar As New List(Of KeyValuePair(Of Type, Action(Of Form)))
 
     Public Sub New(ParamArray cevaplar As String())
         For Each c In cevaplar
@@ -79,12 +79,6 @@ Public Class Kullanici
         Dim k As New Kullanici(cevaplar)
         k.Calistir(islem)
         Return k.Mesajlar
-    End Function
-
-    ''' <summary>When a form of type T is shown (a modal one too), islem acts on it once, as a user would.</summary>
-    Public Function Form(Of T As Form)(islem As Action(Of T)) As Kullanici
-        Formlar.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) islem(CType(f, T))))
-        Return Me
     End Function
 
     Public Sub Calistir(islem As Action)
@@ -100,13 +94,6 @@ Public Class Kullanici
     End Sub
 
     Private Sub Cevapla()
-        For Each bekleyen In Formlar.ToList()
-            Dim frm = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) bekleyen.Key.IsInstanceOfType(f) AndAlso f.Visible)
-            If frm IsNot Nothing Then
-                Formlar.Remove(bekleyen)
-                bekleyen.Value.Invoke(frm)
-            End If
-        Next
         Dim tip = GetType(MessageBox).GetNestedType("MessageBoxForm", BindingFlags.NonPublic)
         For Each frm In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType() Is tip AndAlso f.Visible).ToList()
             Mesajlar.Add(CStr(tip.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm)))
@@ -115,3 +102,116 @@ Public Class Kullanici
         Next
     End Sub
 End Class
+
+''' <summary>
+''' Acts as a user on the windows the program opens while a step runs: message boxes through
+''' Kullanici, and each expected window once as it shows (a modal one too), in the order given.
+''' Mono's file dialogs are managed forms: the paths are typed into the file-name box, then Open.
+''' </summary>
+Friend Module Ekran
+    Friend Class Beklenen
+        Friend Kosul As Func(Of Form, Boolean)
+        Friend Yap As Action(Of Form)
+    End Class
+
+    ''' <summary>The window of exactly type T.</summary>
+    Function Pencere(Of T As Form)(yap As Action(Of T)) As Beklenen
+        Return New Beklenen With {.Kosul = Function(f) f.GetType() Is GetType(T), .Yap = Sub(f) yap(CType(f, T))}
+    End Function
+
+    Function Pencere(kosul As Func(Of Form, Boolean), yap As Action(Of Form)) As Beklenen
+        Return New Beklenen With {.Kosul = kosul, .Yap = yap}
+    End Function
+
+    ''' <summary>The next file dialog: the paths typed into its file-name box, then Open (Save).</summary>
+    Function Dosya(ParamArray yollar As String()) As Beklenen
+        Dim kutu = Function(f As Form) f.Controls.OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+        Return New Beklenen With {
+            .Kosul = Function(f) f.AcceptButton IsNot Nothing AndAlso kutu(f) IsNot Nothing,
+            .Yap = Sub(f)
+                       kutu(f).Text = If(yollar.Length = 1, yollar(0), String.Join(" ", yollar.Select(Function(y) """" & y & """")))
+                       f.AcceptButton.PerformClick()
+                   End Sub}
+    End Function
+
+    ''' <summary>Runs islem; boxes get the answers (then OK), windows their actions. Returns the boxes' texts.</summary>
+    Function Yap(islem As Action, cevaplar As String(), ParamArray pencereler As Beklenen()) As List(Of String)
+        Dim bekleyen = pencereler.ToList(), gorulen As New HashSet(Of Form), hata As Exception = Nothing
+        Dim zamanlayici As New Timer With {.Interval = 50}
+        AddHandler zamanlayici.Tick,
+            Sub()
+                For Each p In bekleyen.ToList()
+                    Dim frm = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso Not gorulen.Contains(f) AndAlso p.Kosul(f))
+                    If frm Is Nothing Then Continue For
+                    bekleyen.Remove(p)
+                    gorulen.Add(frm)
+                    ' Acts after the tick: Mono does not fire a timer whose Tick is still running,
+                    ' and the action may open a modal window that needs the next ticks.
+                    frm.BeginInvoke(New Action(Sub()
+                                                   Try
+                                                       p.Yap(frm)
+                                                   Catch ex As Exception
+                                                       If hata Is Nothing Then hata = ex
+                                                       frm.Close()
+                                                   End Try
+                                               End Sub))
+                    Exit For
+                Next
+            End Sub
+        Dim k As New Kullanici(cevaplar)
+        zamanlayici.Start()
+        Try
+            k.Calistir(islem)
+        Finally
+            zamanlayici.Dispose()
+        End Try
+        If hata IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(hata).Throw()
+        Return k.Mesajlar
+    End Function
+
+    Function Dugme(kap As Control, yazi As String) As Button
+        For Each c As Control In kap.Controls
+            Dim b = If(TypeOf c Is Button AndAlso c.Text = yazi, CType(c, Button), Dugme(c, yazi))
+            If b IsNot Nothing Then Return b
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>A new card, as the program starts it (no message may show).</summary>
+    Function YeniKart() As FrmIseAlim
+        Dim frm As New FrmIseAlim()
+        Assert.Empty(Kullanici.Yap(Sub()
+                                       frm.Yeni()
+                                       frm.Show()
+                                       Application.DoEvents()
+                                   End Sub))
+        Return frm
+    End Function
+
+    ''' <summary>Double-clicks row satir of the grid.</summary>
+    Sub CiftTikla(grid As DevExpress.XtraGrid.GridControl, satir As Integer)
+        CType(grid.MainView, DevExpress.XtraGrid.Views.Grid.GridView).FocusedRowHandle = satir
+        Dim g = CType(grid.Controls(0), DataGridView)
+        GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(0, satir)})
+    End Sub
+
+    ''' <summary>Fills the card's required fields and saves it with Kaydet, answering OK, OK.</summary>
+    Function Kaydet(frm As FrmIseAlim, adi As String, Optional tcNo As String = "") As Integer
+        frm.txtAdi.Text = adi
+        frm.txtSoyadi.Text = "Deneme"
+        frm.txtTCno.Text = tcNo
+        frm.txtdtDogumTarihi.EditValue = New Date(1990, 5, 17)
+        frm.txtBasvurlanDepartman.EditValue = 2
+        Assert.Equal(New Obredex.Editors.Messages("").Saved, Yap(Sub() frm.BarButtonItem1.PerformClick(), {"OK", "OK"}).Last())
+        Return CInt(frm.txtAdayId.Text)
+    End Function
+
+    ''' <summary>A small PNG of the given width in the folder.</summary>
+    Function Resim(klasor As String, ad As String, en As Integer) As String
+        Dim yol = IO.Path.Combine(klasor, ad)
+        Using bmp As New Bitmap(en, 8)
+            bmp.Save(yol, Imaging.ImageFormat.Png)
+        End Using
+        Return yol
+    End Function
+End Module
