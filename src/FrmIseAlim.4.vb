@@ -28,6 +28,9 @@ Partial Public Class FrmIseAlim
 			txtRBseyehatEngeli.SelectedIndex = 0
 			txtRBsigaraKullanimi.SelectedIndex = 0
 			txtRBVardiya.SelectedIndex = 0
+			txtCinsiyet.SelectedIndex = 0
+			txtCbMedeniHali.SelectedItem = Nothing
+			txtAskerlikDurumu.SelectedItem = Nothing
 			txtdtDogumTarihi.EditValue = Nothing
 			txtCocukSayisi.EditValue = 0
 			txtTelefon.Text = ""

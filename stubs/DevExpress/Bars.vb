@@ -1,5 +1,5 @@
-' Stand-in for DevExpress WinForms bars: BarItem/BarButtonItem (raising ItemClick), BarManager, Bar
-' and BarDockControl. A dock control shows, as buttons, the links of the visible bars docked on its
+' Stand-in for DevExpress WinForms bars: BarItem/BarButtonItem (raising ItemClick, also on its
+' ItemShortcut pressed in the manager's form), BarManager, Bar and BarDockControl. A dock control shows, as buttons, the links of the visible bars docked on its
 ' side of the form.
 Namespace DevExpress.XtraBars
 
@@ -21,7 +21,10 @@ Namespace DevExpress.XtraBars
     End Enum
 
     Public Class BarShortcut
+        Friend ReadOnly Key As Keys
+
         Public Sub New(key As Keys)
+            Me.Key = key
         End Sub
     End Class
 
@@ -115,10 +118,20 @@ Namespace DevExpress.XtraBars
         Public ReadOnly Property Bars As New ItemCollection(Of Bar) With {.Changed = Sub() Bars.ToList().ForEach(Sub(b) b.Manager = Me)}
         Public ReadOnly Property DockControls As New ItemCollection(Of BarDockControl)
         Public ReadOnly Property Items As New ItemCollection(Of BarItem)
-        Public Property Form As Control
+        Private _form As Control
         Public Property MainMenu As Bar
         Public Property StatusBar As Bar
         Public Property MaxItemId As Integer
+
+        Public Property Form As Control
+            Get
+                Return _form
+            End Get
+            Set(value As Control)
+                _form = value
+                TryCast(value, XtraEditors.XtraForm)?.BarItems.Add(Items)
+            End Set
+        End Property
 
         Public Sub New(container As ComponentModel.IContainer)
             container?.Add(Me)

@@ -104,12 +104,20 @@ Namespace DevExpress.XtraEditors
 
         Public ReadOnlyText As Boolean
 
+        ' Mono's text box in a combo is kept shorter than its text; as a multi-line box it takes the
+        ' combo's inner height and shows the text's lowest pixels too (Enter adds no line, below).
+        Public Sub New()
+            Dim box = TryCast(GetType(ComboBox).GetField("textbox_ctrl", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(Me), TextBox)
+            If box IsNot Nothing Then box.Multiline = True : box.WordWrap = False
+        End Sub
+
         Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
             If ReadOnlyText Then e.Handled = True
             MyBase.OnKeyPress(e)
         End Sub
 
         Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            If e.KeyCode = Keys.Enter Then e.SuppressKeyPress = True
             If ReadOnlyText AndAlso (e.KeyCode = Keys.Delete OrElse e.KeyCode = Keys.Back) Then e.SuppressKeyPress = True : e.Handled = True
             MyBase.OnKeyDown(e)
         End Sub

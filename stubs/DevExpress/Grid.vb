@@ -237,6 +237,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Table = SourceTable()
             _building = True
             Try
+                ' Leaving the new-row line first: Mono's grid gives no new-row line to columns rebuilt under it.
+                g.CurrentCell = Nothing
                 g.Columns.Clear()
                 For Each c In visible
                     Dim dc As DataGridViewColumn

@@ -16,7 +16,17 @@ Namespace DevExpress.XtraBars.Ribbon
     Public Class RibbonForm
         Inherits XtraEditors.XtraForm
 
+        Private _ribbon As RibbonControl
+
         Public Property Ribbon As RibbonControl
+            Get
+                Return _ribbon
+            End Get
+            Set(value As RibbonControl)
+                _ribbon = value
+                BarItems.Add(value.Items)
+            End Set
+        End Property
     End Class
 
     Public Class RibbonQuickAccessToolbar

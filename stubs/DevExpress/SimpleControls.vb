@@ -1,6 +1,6 @@
 ' Stand-in for DevExpress WinForms SimpleButton (a Button), LabelControl (a Label), GroupControl
 ' (a GroupBox with a caption), SplitContainerControl (a SplitContainer with Panel1/Panel2) and
-' XtraForm (a Form).
+' XtraForm (a Form running its bar items' shortcuts).
 Namespace DevExpress.XtraEditors
 
     Public Class SimpleButton
@@ -111,6 +111,16 @@ Namespace DevExpress.XtraEditors
         Inherits Form
 
         Public ReadOnly Property IconOptions As New ImageOptions
+        ' The items of the form's ribbon and bar managers.
+        Friend ReadOnly BarItems As New List(Of IEnumerable(Of XtraBars.BarItem))
+
+        ' An item's shortcut pressed anywhere in the form does what a click on the item does.
+        Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
+            Dim item = BarItems.SelectMany(Function(items) items).FirstOrDefault(Function(i) i.ItemShortcut IsNot Nothing AndAlso i.ItemShortcut.Key = keyData)
+            If item Is Nothing Then Return MyBase.ProcessCmdKey(msg, keyData)
+            item.PerformClick()
+            Return True
+        End Function
     End Class
 
 End Namespace

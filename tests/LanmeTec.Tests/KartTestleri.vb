@@ -218,7 +218,7 @@ Public Class KartTestleri
                                            SertifikaEkle(frm, "İlk Yardım", "Kızılay", #2/20/2021#, "16", "Sertifika")
                                        End Sub))
 
-            Assert.Equal({Msg.AskSave, Msg.Saved}, Kaydet(frm, "OK", "OK"))
+            Assert.Equal({Msg.AskSave, Msg.Saved}, Kullanici.Yap(Sub() Tus(frm.txtAdi, Keys.F2), "OK", "OK"))
 
             Dim id = frm.txtAdayId.Text
             Assert.Equal({"Kaan|Yılmaz|10000000146|1990-05-17|True|5321234567|2|25000.5"},
@@ -265,14 +265,18 @@ Public Class KartTestleri
         Dim frm = YeniKart()
         Try
             Aday(frm, "Sonraki")
+            frm.txtCinsiyet.SelectedIndex = 1
+            frm.txtCbMedeniHali.SelectedItem = "Evli"
+            frm.txtAskerlikDurumu.SelectedItem = "Tecilli"
             Assert.Empty(Kullanici.Yap(Sub() SertifikaEkle(frm, "Kurs", "Kurum", #3/3/2022#, "8", "Belge")))
 
-            Assert.Equal({Msg.AskSave, Msg.Saved}, Kullanici.Yap(Sub() frm.BarButtonItem2.PerformClick()))
+            Assert.Equal({Msg.AskSave, Msg.Saved}, Kullanici.Yap(Sub() Tus(frm.txtAdi, Keys.Shift Or Keys.F2)))
 
             Assert.Equal({"Kurs"}, Satirlar("select SRTKURSAD from TIK_ISEALIMSERTIFIKA where ADAYID=(select max(ADAYID) from TIK_ISEALIMADAY where ADAYADI='Sonraki')"))
             Assert.Equal("", frm.txtAdayId.Text)
             Assert.Equal("", frm.txtAdi.Text)
             Assert.Null(frm.txtdtDogumTarihi.EditValue)
+            Assert.Equal("0|||False", String.Join("|", frm.txtCinsiyet.SelectedIndex, frm.txtCbMedeniHali.SelectedItem, frm.txtAskerlikDurumu.SelectedItem, frm.txtTecilTarihi.Visible))
             Assert.Equal(0, frm.GridSertifika.DataRowCount)
         Finally
             frm.Dispose()
@@ -371,7 +375,7 @@ Public Class KartTestleri
 
             Assert.Equal({Msg.AskNew}, Kullanici.Yap(Sub() frm.BarButtonItem3.PerformClick(), "OK"))
             Assert.Equal("", frm.txtAdi.Text)
-            Assert.Empty(Kullanici.Yap(Sub() frm.BarButtonItem4.PerformClick()))
+            Assert.Empty(Kullanici.Yap(Sub() Tus(frm.txtAdi, Keys.Escape)))
             Assert.False(frm.Visible)
         Finally
             frm.Dispose()
@@ -380,32 +384,39 @@ Public Class KartTestleri
 
     <Fact>
     Public Sub Bolumler_EklenirSilinirDuzenlenirKaydedilirYuklenir()
-        Dim frm = YeniKart(), frm2 As FrmIseAlim = Nothing
+        Dim frm = YeniKart()
         Try
             Aday(frm, "Bölümlü")
             Assert.Equal(Enumerable.Repeat(SatirSilSorusu, 7), Kullanici.Yap(Sub() BolumleriDoldur(frm)))
             Assert.Equal({Msg.AskSave, Msg.Saved}, Kaydet(frm, "OK", "OK"))
 
-            ' Saved, then opened again: each section's table and grid hold exactly the rows left on the card.
+            ' Saved, Yeni, then opened again: each section's table and grid hold exactly the rows left on the card.
             Dim id = frm.txtAdayId.Text
-            frm2 = YeniKart()
-            Assert.Empty(Kullanici.Yap(Sub() frm2.EskiIseAlim(CInt(id))))
+            Assert.Empty(Kullanici.Yap(Sub()
+                                           frm.BarButtonItem3.PerformClick()
+                                           frm.EskiIseAlim(CInt(id))
+                                       End Sub))
             Dim bolumler = {
-                (frm2.GridSertifika, "TIK_ISEALIMSERTIFIKA", "SRTKURSAD,SRTVERENFIRMA,SRTTAR,SRTSURE,SRTAD", "Kurs B2|Kurum B|2021-02-20|10|Belge B"),
-                (frm2.GridBaglanti, "TIK_ISEALIMBAGLANTI", "BGLTUR,BGLADRES", "Linkedin|linkedin.com/b2"),
-                (frm2.GridReferans, "TIK_ISEALIMREFERANS", "REFADSOYAD,REFFIRMA,REFPOZISYON,REFTELNO", "Ayşe Kaya|Firma B2|Müdür|5554445566"),
-                (frm2.GridTecrube, "TIK_ISEALIMTECRUBE", "TECFIRMA,TECGOREV,TECGIRTAR,TECCIKTAR,TECTOPLAMCALISMA,TECAYRILISNEDEN,TECACIK1", "Firma Y|Kıdemli Uzman|2019-01-01|2020-06-30|1,5 yıl|Taşınma|Not"),
-                (frm2.GridViewEgitim, "TIK_ISEALIMOGRENIM", "OGROKUL,OGROKULBOLUM,OGRIL,OGRBASTAR,OGRBITTAR,OGRNOTORT", "Ege Üni|Fizik|İzmir|2008-09-01|2012-06-30|72.5"),
-                (frm2.GridViewYabanciDil, "TIK_ISEALIMDIL", "DILAD,DILOKUMA,DILYAZMA,DILKONUSMA", "Almanca|2|1|2"),
-                (frm2.GridBeceriler, "TIK_ISEALIMBECERI", "BECERITIP,BECERIADI,BECERIDERECE,BECERIACIK", "Makine/Teçhizat|Forklift|3|Ehliyetli"),
-                (frm2.GridHobi, "TIK_ISEALIMHOBI", "HOBIACIK", "Satranç;Yüzme")}
+                (frm.GridSertifika, "TIK_ISEALIMSERTIFIKA", "SRTKURSAD,SRTVERENFIRMA,SRTTAR,SRTSURE,SRTAD", "Kurs B2|Kurum B|2021-02-20|10|Belge B"),
+                (frm.GridBaglanti, "TIK_ISEALIMBAGLANTI", "BGLTUR,BGLADRES", "Linkedin|linkedin.com/b2"),
+                (frm.GridReferans, "TIK_ISEALIMREFERANS", "REFADSOYAD,REFFIRMA,REFPOZISYON,REFTELNO", "Ayşe Kaya|Firma B2|Müdür|5554445566"),
+                (frm.GridTecrube, "TIK_ISEALIMTECRUBE", "TECFIRMA,TECGOREV,TECGIRTAR,TECCIKTAR,TECTOPLAMCALISMA,TECAYRILISNEDEN,TECACIK1", "Firma Y|Kıdemli Uzman|2019-01-01|2020-06-30|1,5 yıl|Taşınma|Not"),
+                (frm.GridViewEgitim, "TIK_ISEALIMOGRENIM", "OGROKUL,OGROKULBOLUM,OGRIL,OGRBASTAR,OGRBITTAR,OGRNOTORT", "Ege Üni|Fizik|İzmir|2008-09-01|2012-06-30|72.5"),
+                (frm.GridViewYabanciDil, "TIK_ISEALIMDIL", "DILAD,DILOKUMA,DILYAZMA,DILKONUSMA", "Almanca|2|1|2"),
+                (frm.GridBeceriler, "TIK_ISEALIMBECERI", "BECERITIP,BECERIADI,BECERIDERECE,BECERIACIK", "Makine/Teçhizat|Forklift|3|Ehliyetli"),
+                (frm.GridHobi, "TIK_ISEALIMHOBI", "HOBIACIK", "Satranç;Yüzme")}
             For Each b In bolumler
                 Assert.Equal(b.Item4, String.Join(";", Satirlar("select " & b.Item3 & " from " & b.Item2 & " where ADAYID=" & id)))
                 Assert.Equal(b.Item4, String.Join(";", Satirlar(b.Item1, b.Item3.Split(","c))))
             Next
+            Assert.Equal(3, CType(frm.HobiGridControl.Controls(0), DataGridView).Rows.Count)
+
+            ' A hobby typed into the reopened card is added to the ones it shows.
+            HobiYaz(frm, "Kitap")
+            Assert.Equal({Msg.AskSave, Msg.Saved}, Kaydet(frm, "OK", "OK"))
+            Assert.Equal({"Satranç", "Yüzme", "Kitap"}, Satirlar("select HOBIACIK from TIK_ISEALIMHOBI where ADAYID=" & id & " order by HOBIID"))
         Finally
             frm.Dispose()
-            frm2?.Dispose()
         End Try
     End Sub
 

@@ -50,11 +50,11 @@ Public Class ListeTestleri
             Assert.Equal({"Ayşe", "Mehmet"}, kartlar.Select(Function(k) k.txtAdi.Text))
 
             Dim sonraki = AdayEkle("Zeynep", 3)
-            frm.btnYenile.PerformClick()
+            Tus(frm.GridControl1, Keys.F5)
             Assert.Equal(idler.Count + 1, frm.GridView1.DataRowCount)
             Assert.Equal(sonraki, CInt(frm.GridView1.GetRowCellValue(0, "ADAYID")))
 
-            frm.btnKapat.PerformClick()
+            Tus(frm.GridControl1, Keys.Escape)
             Assert.True(frm.IsDisposed)
         Finally
             kartlar.ForEach(Sub(k) k.Dispose())

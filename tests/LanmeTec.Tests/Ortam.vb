@@ -188,6 +188,11 @@ Friend Module Ekran
         Return frm
     End Function
 
+    ''' <summary>Presses tus (with its modifier keys) while alan has the focus.</summary>
+    Sub Tus(alan As Control, tus As Keys)
+        GetType(Control).GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(alan, {Message.Create(alan.Handle, &H100, New IntPtr(tus And Keys.KeyCode), IntPtr.Zero), tus})
+    End Sub
+
     ''' <summary>Double-clicks row satir of the grid.</summary>
     Sub CiftTikla(grid As DevExpress.XtraGrid.GridControl, satir As Integer)
         CType(grid.MainView, DevExpress.XtraGrid.Views.Grid.GridView).FocusedRowHandle = satir
