@@ -1,6 +1,6 @@
 ' Stand-in for DevExpress WinForms bars: BarItem/BarButtonItem (raising ItemClick, also on its
-' ItemShortcut pressed in the manager's form), BarManager, Bar and BarDockControl. A dock control shows, as buttons, the links of the visible bars docked on its
-' side of the form.
+' ItemShortcut pressed in the manager's form), BarManager, Bar and BarDockControl. A dock control
+' shows, as buttons, the links of the visible bars docked on its side of the form.
 Namespace DevExpress.XtraBars
 
     Public Enum BarItemPaintStyle
