@@ -97,8 +97,8 @@ Partial Public Class FrmIseAlim
 			Exit Sub
 		End If
 		Try
-			' SecimSertifika is -1 while adding; otherwise it holds the grid row handle, used
-			' directly as the DataTable row index.
+			' SecimSertifika is -1 while adding; otherwise it holds the DataTable index of the row
+			' that was double-clicked.
 			If SecimSertifika <= -1 Then
 				' Values go in by column position from the schema filled in Yeni; the two leading
 				' columns get 0 for a new entry.
@@ -126,7 +126,7 @@ Partial Public Class FrmIseAlim
 	Private Sub GridControl4_DoubleClick(sender As Object, e As EventArgs) Handles GridControlSertifika.DoubleClick
 		Try
 			If GridSertifika.FocusedRowHandle >= 0 Then
-				SecimSertifika = GridSertifika.FocusedRowHandle
+				SecimSertifika = dtSertifika.Rows.IndexOf(GridSertifika.GetFocusedDataRow())
 				txtKursSeminerAdi.Text = GridSertifika.GetFocusedRowCellValue("SRTKURSAD").ToString.Trim
 				txtSertifikaVerenKurum.Text = GridSertifika.GetFocusedRowCellValue("SRTVERENFIRMA").ToString.Trim
 				' The cell goes through a string before CDate, so it is parsed with the current
@@ -179,7 +179,7 @@ Partial Public Class FrmIseAlim
 				dtBaglanti(SecimBaglanti)("BGLTUR") = txtbaglantiCBTuru.SelectedItem
 				dtBaglanti(SecimBaglanti)("BGLADRES") = txtBaglantiAdresi.Text
 			End If
-			dtSertifika.AcceptChanges()
+			dtBaglanti.AcceptChanges()
 			BaglantiYeni()
 		Catch ex As Exception
 			Msg.Hata(ex)
@@ -195,7 +195,7 @@ Partial Public Class FrmIseAlim
 				txtbaglantiCBTuru.Text = GridBaglanti.GetFocusedRowCellValue("BGLTUR").ToString.Trim
 				txtBaglantiAdresi.Text = GridBaglanti.GetFocusedRowCellValue("BGLADRES").ToString.Trim
 
-				SecimBaglanti = GridBaglanti.FocusedRowHandle
+				SecimBaglanti = dtBaglanti.Rows.IndexOf(GridBaglanti.GetFocusedDataRow())
 			End If
 		Catch ex As Exception
 			Msg.Hata(ex)
@@ -245,7 +245,7 @@ Partial Public Class FrmIseAlim
 			' The phone number is the duplicate key; the text comparison is exact, with no
 			' trimming, so spacing differences count as different numbers.
 			For i As Integer = 0 To dtReferans.Rows.Count - 1
-				If i <> SecimReferans AndAlso txtReferansTelefonNo.Text = dtReferans(i)("REFTELNO").ToString() Then
+				If i <> SecimReferans AndAlso dtReferans.Rows(i).RowState <> DataRowState.Deleted AndAlso txtReferansTelefonNo.Text = dtReferans(i)("REFTELNO").ToString() Then
 					Msg.Mesaj("Referans Daha Önce Eklenmiş..", True)
 					Exit Sub
 				End If
@@ -268,7 +268,7 @@ Partial Public Class FrmIseAlim
 	Private Sub GridControlReferans_DoubleClick(sender As Object, e As EventArgs) Handles GridControlReferans.DoubleClick
 		Try
 			If GridReferans.FocusedRowHandle >= 0 Then
-				SecimReferans = GridReferans.FocusedRowHandle
+				SecimReferans = dtReferans.Rows.IndexOf(GridReferans.GetFocusedDataRow())
 				txtReferansAdiSyoadi.Text = GridReferans.GetFocusedRowCellValue("REFADSOYAD").ToString.Trim
 				txtReferansFiram.Text = GridReferans.GetFocusedRowCellValue("REFFIRMA").ToString.Trim
 				txtReferansPozisyon.Text = GridReferans.GetFocusedRowCellValue("REFPOZISYON").ToString.Trim

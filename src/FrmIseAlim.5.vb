@@ -66,7 +66,7 @@ Partial Public Class FrmIseAlim
             ' Only non-negative handles are data rows. Group rows and other non-data rows have
             ' negative handles and are not loaded.
             If GridTecrube.FocusedRowHandle >= 0 Then
-                SecimTecrube = GridTecrube.FocusedRowHandle
+                SecimTecrube = dtTecrube.Rows.IndexOf(GridTecrube.GetFocusedDataRow())
                 txtTecrubeIsyeriAdi.Text = GridTecrube.GetFocusedRowCellValue("TECFIRMA").ToString.Trim
                 txtTecrubeGorev.Text = GridTecrube.GetFocusedRowCellValue("TECGOREV").ToString.Trim
                 ' A DBNull cell turns into empty text here, and CDate then throws. Fields set on
@@ -131,7 +131,7 @@ Partial Public Class FrmIseAlim
     Private Sub EgitimGridControl_DoubleClick(sender As Object, e As EventArgs) Handles EgitimGridControl.DoubleClick
         Try
             If GridViewEgitim.FocusedRowHandle >= 0 Then
-                SecimEgitim = GridViewEgitim.FocusedRowHandle
+                SecimEgitim = dtEgitim.Rows.IndexOf(GridViewEgitim.GetFocusedDataRow())
                 txtODurumuMezunOkul.Text = GridViewEgitim.GetFocusedRowCellValue("OGROKUL").ToString.Trim
                 txtODurumuOkulBolum.Text = GridViewEgitim.GetFocusedRowCellValue("OGROKULBOLUM").ToString.Trim
                 txtODurumuSehir.Text = GridViewEgitim.GetFocusedRowCellValue("OGRIL").ToString.Trim
@@ -157,16 +157,17 @@ Partial Public Class FrmIseAlim
                 txtODurumuYabanciDil.Focus()
                 Exit Sub
             End If
-            ' Kontrol counts grid rows whose DILAD text exactly equals the chosen language.
+            ' Kontrol counts grid rows other than the one under edit whose DILAD text exactly
+            ' equals the chosen language.
             Dim Kontrol As Integer = 0
             For i As Integer = 0 To GridViewYabanciDil.DataRowCount - 1
-                If txtODurumuYabanciDil.SelectedItem = GridViewYabanciDil.GetRowCellValue(i, "DILAD").ToString Then
+                If dtYabanciDil.Rows.IndexOf(GridViewYabanciDil.GetDataRow(i)) <> SecimYabanciDil AndAlso txtODurumuYabanciDil.SelectedItem = GridViewYabanciDil.GetRowCellValue(i, "DILAD").ToString Then
                     Kontrol += 1
                 End If
             Next
             If SecimYabanciDil <= -1 Then
-                ' In add mode a single match means the language is already listed.
-                If Kontrol = 1 Then
+                ' In add mode any match means the language is already listed.
+                If Kontrol >= 1 Then
                     msg.Mesaj("Seçmiş Olduğunuz Dil Tabloda Var..", True)
                     txtODurumuYabanciDil.Focus()
                     Exit Sub
@@ -176,9 +177,8 @@ Partial Public Class FrmIseAlim
                     dtYabanciDil.Rows.Add(0, 0, txtODurumuYabanciDil.SelectedItem, txtODurumuRBOkuma.SelectedIndex, txtODurumuRBYazma.SelectedIndex, txtODurumuRBKonusma.SelectedIndex)
                 End If
             Else
-                ' In edit mode the row being edited is counted too when it keeps its language, so
-                ' the threshold here is 2.
-                If Kontrol = 2 Then
+                ' In edit mode the row being edited is not counted, so any match is another row.
+                If Kontrol >= 1 Then
                     msg.Mesaj("Seçmiş Olduğunuz Dil Tabloda Var..", True)
                     txtODurumuYabanciDil.Focus()
                     Exit Sub
@@ -198,7 +198,7 @@ Partial Public Class FrmIseAlim
     Private Sub YabanciDilGridControl_DoubleClick(sender As Object, e As EventArgs) Handles YabanciDilGridControl.DoubleClick
         Try
             If GridViewYabanciDil.FocusedRowHandle >= 0 Then
-                SecimYabanciDil = GridViewYabanciDil.FocusedRowHandle
+                SecimYabanciDil = dtYabanciDil.Rows.IndexOf(GridViewYabanciDil.GetFocusedDataRow())
                 ' Setting Text rather than SelectedItem loads the language by its display text.
                 txtODurumuYabanciDil.Text = GridViewYabanciDil.GetFocusedRowCellValue("DILAD").ToString.Trim
                 txtODurumuRBOkuma.SelectedIndex = CInt(GridViewYabanciDil.GetFocusedRowCellValue("DILOKUMA").ToString.Trim)
@@ -231,9 +231,10 @@ Partial Public Class FrmIseAlim
             ' This check reads dtBeceriler directly rather than the grid. The name comparison is
             ' exact and case-sensitive.
             For i As Integer = 0 To dtBeceriler.Rows.Count - 1
-                ' The row under edit is skipped so it does not match its own name. In add mode the
-                ' index is negative, so every row is checked.
-                If i <> SecimBeceriler AndAlso txtBecerilerAdi.Text = dtBeceriler.AsEnumerable.ElementAtOrDefault(i).Item("BECERIADI").ToString Then
+                ' The row under edit is skipped so it does not match its own name, and so are rows
+                ' deleted from the grid. In add mode the index is negative, so every other row is
+                ' checked.
+                If i <> SecimBeceriler AndAlso dtBeceriler.Rows(i).RowState <> DataRowState.Deleted AndAlso txtBecerilerAdi.Text = dtBeceriler.AsEnumerable.ElementAtOrDefault(i).Item("BECERIADI").ToString Then
                     Msg.Mesaj("Beceri Daha Önce Eklenmiş...", True)
                     txtBecerilerAdi.Focus()
                     Exit Sub
@@ -261,7 +262,7 @@ Partial Public Class FrmIseAlim
     Private Sub BecerilerGridControl_DoubleClick(sender As Object, e As EventArgs) Handles BecerilerGridControl.DoubleClick
         Try
             If GridBeceriler.FocusedRowHandle >= 0 Then
-                SecimBeceriler = GridBeceriler.FocusedRowHandle
+                SecimBeceriler = dtBeceriler.Rows.IndexOf(GridBeceriler.GetFocusedDataRow())
                 txtBecerilerCBTipi.Text = GridBeceriler.GetFocusedRowCellValue("BECERITIP").ToString.Trim
                 txtBecerilerAdi.Text = GridBeceriler.GetFocusedRowCellValue("BECERIADI").ToString.Trim
                 ' The stored level index is restored with CInt. An empty cell makes CInt throw,

@@ -480,10 +480,20 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End Set
         End Property
 
-        Public Function GetRowCellValue(rowHandle As Integer, fieldName As String) As Object
+        ''' <summary>The table row shown in the row; Nothing for a handle of no data row.</summary>
+        Public Function GetDataRow(rowHandle As Integer) As DataRow
             Dim rows = DataRows()
-            If rowHandle < 0 OrElse rowHandle >= rows.Count OrElse Not rows(rowHandle).Table.Columns.Contains(fieldName) Then Return Nothing
-            Return rows(rowHandle)(fieldName)
+            Return If(rowHandle >= 0 AndAlso rowHandle < rows.Count, rows(rowHandle), Nothing)
+        End Function
+
+        Public Function GetFocusedDataRow() As DataRow
+            Return GetDataRow(FocusedRowHandle)
+        End Function
+
+        Public Function GetRowCellValue(rowHandle As Integer, fieldName As String) As Object
+            Dim row = GetDataRow(rowHandle)
+            If row Is Nothing OrElse Not row.Table.Columns.Contains(fieldName) Then Return Nothing
+            Return row(fieldName)
         End Function
 
         Public Function GetRowCellValue(rowHandle As Integer, column As GridColumn) As Object
@@ -498,10 +508,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return GetRowCellValue(FocusedRowHandle, fieldName)
         End Function
 
-        ''' <summary>Removes the focused (selected) row from the data table.</summary>
+        ''' <summary>Deletes the focused (selected) row's DataRow, as DevExpress does for a DataTable:
+        ''' an unchanged row stays in the table as Deleted until AcceptChanges.</summary>
         Public Sub DeleteSelectedRows()
-            Dim handle = FocusedRowHandle, rows = DataRows()
-            If handle >= 0 AndAlso handle < rows.Count Then rows(handle).Table.Rows.Remove(rows(handle))
+            GetFocusedDataRow()?.Delete()
         End Sub
 
         ''' <summary>Focuses the new-row line, ready for the user to type a row.</summary>
