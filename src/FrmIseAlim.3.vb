@@ -41,7 +41,7 @@ Partial Public Class FrmIseAlim
             Dim YasHesapla As Integer = Tarih.YasHesapla(txtdtDogumTarihi.EditValue, Now())
 
             ' Age bands: 18 and over continue without a prompt. Ages 16 and 17 ask for
-            ' confirmation, as do ages 6 to 15. Below 5 the save is refused with no choice.
+            ' confirmation, as do ages 5 to 15. Below 5 the save is refused with no choice.
             If YasHesapla >= 18 Then
             ElseIf YasHesapla < 18 And YasHesapla >= 16 Then
                 If Msg.Sor("Aday Yaşı 18'den Küçük 
@@ -49,7 +49,7 @@ Devam Etmek İstediğinize Emin Misiniz..", False) = Windows.Forms.DialogResult.
                 Else
                     Return
                 End If
-            ElseIf YasHesapla < 16 And YasHesapla > 5 Then
+            ElseIf YasHesapla < 16 And YasHesapla >= 5 Then
                 If Msg.Sor("Aday Yaşı 16'dan Küçük 
 Devam Etmek İstediğinize Emin Misiniz..", False) = Windows.Forms.DialogResult.OK Then
                 Else
@@ -506,8 +506,14 @@ VALUES(@pDOKID,@pDOKPERID,@pDOKDOSKOD,@pDOKDOSYA,
                     Next
                 End If
 
-                ' These flags are cleared only after every section has been written. The next save
-                ' then rewrites only the sections edited after this point.
+                ' Commit is the only point where anything becomes permanent. An exception from any
+                ' statement above jumps to the Catch, which rolls back the whole set. A failed
+                ' save therefore leaves no half-written candidate or half-replaced child list in
+                ' the database.
+                Tran.Commit()
+
+                ' These flags are cleared only after the save has committed. The next save then
+                ' rewrites only the sections edited after this point.
                 SertifikaDegisiklik = False
                 BaglantiDegisiklik = False
                 ReferansDegisiklik = False
@@ -519,12 +525,6 @@ VALUES(@pDOKID,@pDOKPERID,@pDOKDOSKOD,@pDOKDOSYA,
                 OzlukDegisiklik = False
 
                 Bekle = False
-
-                ' Commit is the only point where anything becomes permanent. An exception from any
-                ' statement above jumps to the Catch, which rolls back the whole set. A failed
-                ' save therefore leaves no half-written candidate or half-replaced child list in
-                ' the database.
-                Tran.Commit()
 
                 ' The documents are reloaded only after the commit. They are looked up by
                 ' Path.IseAlimPath plus the trimmed candidate id, so a new candidate uses the id
@@ -547,12 +547,15 @@ VALUES(@pDOKID,@pDOKPERID,@pDOKDOSKOD,@pDOKDOSYA,
             Catch ex As Exception
                 ' The error is reported first, then the transaction is rolled back. An exception
                 ' from Rollback itself is swallowed, so the message shown is always the original
-                ' failure.
+                ' failure. A rolled-back new candidate loses its id, so the next save inserts it
+                ' again; the connection is released as after a save.
                 Msg.Hata(ex)
                 Try
                     Tran.Rollback()
+                    If adayId = 0 Then txtAdayId.Text = ""
                 Catch ex1 As Exception
                 End Try
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
             End Try
 
         Catch ex As Exception

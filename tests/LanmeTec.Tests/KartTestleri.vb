@@ -261,6 +261,25 @@ Public Class KartTestleri
     End Sub
 
     <Fact>
+    Public Sub Kaydet_BolumYazilamazsaYeniAdayGeriAlinir_SonrakiKayitEkler()
+        Dim frm = YeniKart()
+        Try
+            Aday(frm, "Geri Alınan")
+            Assert.Empty(Kullanici.Yap(Sub() SertifikaEkle(frm, "Kurs", "Kurum", #3/3/2022#, "8", "Belge")))
+            Dim mesajlar As List(Of String) = Nothing
+            Ortam.TabloYokken("TIK_ISEALIMSERTIFIKA", Sub() mesajlar = Kaydet(frm, "OK", "OK"))
+            Assert.Equal(Msg.AskSave, mesajlar(0))
+            Assert.DoesNotContain(Msg.Saved, mesajlar)
+            Assert.Equal("", frm.txtAdayId.Text)
+
+            Assert.Equal({Msg.AskSave, Msg.Saved}, Kaydet(frm, "OK", "OK"))
+            Assert.Equal({"Kurs"}, Satirlar("select SRTKURSAD from TIK_ISEALIMSERTIFIKA where ADAYID=(select ADAYID from TIK_ISEALIMADAY where ADAYADI='Geri Alınan')"))
+        Finally
+            frm.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub KaydetVeYeni_KaydederVeKartiBosaltir()
         Dim frm = YeniKart()
         Try

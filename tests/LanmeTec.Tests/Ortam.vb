@@ -48,6 +48,16 @@ Public Class Ortam
         Return dt
     End Function
 
+    ''' <summary>Runs islem while the table is missing (renamed away on the stand-in's SQLite), so the SQL that names it fails.</summary>
+    Public Shared Sub TabloYokken(tablo As String, islem As Action)
+        Sorgu("alter table " & tablo & " rename to " & tablo & "_YOK")
+        Try
+            islem()
+        Finally
+            Sorgu("alter table " & tablo & "_YOK rename to " & tablo)
+        End Try
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         SqlClient.SqlConnection.ClearAllPools()
         Sunucu.Kill()
