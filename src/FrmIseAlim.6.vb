@@ -437,7 +437,7 @@ Partial Public Class FrmIseAlim
 
 
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -494,9 +494,7 @@ Partial Public Class FrmIseAlim
                 sn.SnapView(kod, txtAdayId.Text.Trim)
             End If
         Catch ex As Exception
-            ' Unlike the other handlers, this one passes errors on to the caller instead of
-            ' showing them with Msg.Hata.
-            Throw ex
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -533,7 +531,8 @@ Partial Public Class FrmIseAlim
         Try
             Dim op As New OpenFileDialog
             ' Several files can be added in one pass, in the order the dialog returns them. A file
-            ' that is not an image throws and ends the loop, but earlier images stay added.
+            ' that is not an image throws and ends the loop with a message, but earlier images stay
+            ' added.
             ' Image.FromFile keeps each file locked until its image is disposed.
             op.Multiselect = True
             If op.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -544,6 +543,7 @@ Partial Public Class FrmIseAlim
             End If
 
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
 
     End Sub

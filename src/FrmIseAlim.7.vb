@@ -21,6 +21,7 @@ Partial Public Class FrmIseAlim
             Dim frm As New FrmListDizaynTip(Moduller.Is_Basvuru, txtAdayId.Text.Trim, "", "")
             frm.ShowDialog()
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -54,6 +55,7 @@ Partial Public Class FrmIseAlim
             ' from the province combo's current text.
             bolge.IlceCombo(txtAdresil.Text, txtAdresilce)
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 

@@ -2,6 +2,7 @@ Imports ObredexIK.Library.Repository
 
 Public Class FrmListAday
     Dim Baglan As New SqlClient.SqlConnection
+    Dim Msg As New ObredexCommon.Obredex.Editors.Messages(ObredexCommon.Islemler.ApplicationName)
     Public FormDialog As Boolean = False
     Public Iresult As New List(Of Integer)
 
@@ -82,7 +83,8 @@ Public Class FrmListAday
                 Baglan.Close()
             End If
         Catch ex As Exception
-
+            Baglan.Close()
+            Msg.Hata(ex)
         End Try
 
 

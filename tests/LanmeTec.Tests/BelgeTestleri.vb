@@ -97,7 +97,7 @@ Public Class BelgeTestleri
     End Sub
 
     <Fact>
-    Public Sub OzlukDokuman_KayitsizKartta_Acilmaz_SilinenBelgeKayittanGider()
+    Public Sub OzlukDokuman_KayitsizKartta_Acilmaz_SecimsizHataGosterir_SilinenBelgeKayittanGider()
         Dim png = Resim(Ortam.Klasor, "kimlik.png", 12)
         Dim frm = YeniKart()
         Try
@@ -111,6 +111,11 @@ Public Class BelgeTestleri
             Assert.False(acildi)
 
             Dim id = Kaydet(frm, "Silinen Belge")
+            ' With no type row focused, viewing shows the error and the card stays open.
+            CType(frm.GridControl3.Controls(0), DataGridView).CurrentCell = Nothing
+            Assert.Single(Kullanici.Yap(Sub() frm.secDokuman2.PerformClick(frm.secDokuman2.Buttons(0))))
+            Assert.True(frm.Visible)
+
             frm.GridView3.FocusedRowHandle = TurSatiri(frm, "KIMLIK")
             Yap(Sub() frm.secDokuman.PerformClick(frm.secDokuman.Buttons(0)), {},
                 Pencere(Of FrmDokuman)(Sub(f)

@@ -54,6 +54,9 @@ Public Class ListeTestleri
             Assert.Equal(idler.Count + 1, frm.GridView1.DataRowCount)
             Assert.Equal(sonraki, CInt(frm.GridView1.GetRowCellValue(0, "ADAYID")))
 
+            ' A refresh whose query fails says so.
+            Ortam.TabloYokken("TIK_ISEALIMADAY", Sub() Assert.Single(Kullanici.Yap(Sub() Tus(frm.GridControl1, Keys.F5))))
+
             Tus(frm.GridControl1, Keys.Escape)
             Assert.True(frm.IsDisposed)
         Finally
