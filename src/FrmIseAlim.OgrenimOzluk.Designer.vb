@@ -5,7 +5,7 @@ Partial Class FrmIseAlim
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponentPart4()
+    Private Sub InitializeOgrenimOzluk()
 
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmIseAlim))
         Me.GridColumn32.Caption = "Hobiler/İlgi Alanları"

@@ -2,7 +2,7 @@ Partial Class FrmIseAlim
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponentPart3()
+    Private Sub InitializeSertifikaTecrube()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmIseAlim))
         Me.GridSRTVERENFIRMA.Caption = "Kurum"
         Me.GridSRTVERENFIRMA.FieldName = "SRTVERENFIRMA"

@@ -13,7 +13,7 @@ Partial Class FrmIseAlim
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponentPart2()
+    Private Sub InitializeGenelBilgiler()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmIseAlim))
         Me.txtBasvurlanDepartman.Properties.NullText = ""
         Me.txtBasvurlanDepartman.Size = New System.Drawing.Size(198, 20)
