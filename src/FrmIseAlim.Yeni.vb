@@ -9,7 +9,7 @@ Partial Public Class FrmIseAlim
 #Region "Yeni"
 
 	''' <summary>
-	''' Ýþe Alýmda Kart Üzerinde ki tüm bilgileri temizleyerek yeni kayýt iþlemi için hazýrlanýr
+	''' İşe Alımda Kart Üzerinde ki tüm bilgileri temizleyerek yeni kayıt işlemi için hazırlanır
 	''' </summary>
 	Public Sub GenelBilgiYeni()
 		' Setting the radio groups to index 0 fires their change handlers, which hide the licence
@@ -123,7 +123,7 @@ Partial Public Class FrmIseAlim
 	''' Negative handles belong to group or new-item rows and carry no record, so only data rows
 	''' load into the editor.
 	''' </summary>
-	Private Sub GridControl4_DoubleClick(sender As Object, e As EventArgs) Handles GridControlSertifika.DoubleClick
+	Private Sub GridControlSertifika_DoubleClick(sender As Object, e As EventArgs) Handles GridControlSertifika.DoubleClick
 		Try
 			If GridSertifika.FocusedRowHandle >= 0 Then
 				SecimSertifika = dtSertifika.Rows.IndexOf(GridSertifika.GetFocusedDataRow())
@@ -306,7 +306,7 @@ Partial Public Class FrmIseAlim
 
 #End Region
 
-#Region "Öðrenim"
+#Region "Öğrenim"
 
 
 	Public Sub OgrenimDurumuYeni()
@@ -386,7 +386,7 @@ Partial Public Class FrmIseAlim
 			BaglantiYeni()
 			cmd.CommandText = "SELECT top 1 * FROM " & Islemler.IKName & "..TIK_ISEALIMBAGLANTI WHERE 1=0"
 			' The adapter and every query share the same SqlCommand, so changing CommandText alone
-			' is enough for the next Fill; the query at 405 relies on this.
+			' is enough for the next Fill; the queries below rely on this.
 			da.SelectCommand = cmd
 			dtBaglanti.Rows.Clear()
 			da.Fill(dtBaglanti)
