@@ -1,5 +1,4 @@
 Imports DevExpress.XtraEditors
-Imports Microsoft.VisualBasic.CompilerServices
 Imports ObredexCommon
 Imports ObredexIK.Library
 
@@ -77,7 +76,7 @@ Partial Public Class FrmIseAlim
 
     ''' <summary>
     ''' One flag per section, set by the handlers below whenever that section's table changes.
-    ''' Nothing in this file sets them back to False.
+    ''' Kaydet and EskiIseAlim set them back to False.
     ''' </summary>
     Private SertifikaDegisiklik As Boolean = False
     Private BaglantiDegisiklik As Boolean = False

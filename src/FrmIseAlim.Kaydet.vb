@@ -530,7 +530,7 @@ VALUES(@pDOKID,@pDOKPERID,@pDOKDOSKOD,@pDOKDOSYA,
                 ' Path.IseAlimPath plus the trimmed candidate id, so a new candidate uses the id
                 ' just returned by SCOPE_IDENTITY.
                 UserDocument1.Getir(Path.IseAlimPath & txtAdayId.Text.Trim, True)
-                UserDocument1.Getir(Path.IseAlimPath & txtAdayId.Text.ToString.Trim)
+                UserDocument1.Getir(Path.IseAlimPath & txtAdayId.Text.Trim)
 
                 ' The connection is released once the save has committed. The next save reopens
                 ' it.

@@ -33,27 +33,27 @@ Partial Public Class FrmIseAlim
                 txtAdi.Text = reader("ADAYADI").ToString.Trim
                 txtSoyadi.Text = reader("ADAYSOYAD").ToString.Trim
                 txtTCno.Text = reader("ADAYTCNO").ToString.Trim
-                txtBasvuruTarihi.EditValue = (Con.StringToDate(reader("ADAYBASVURTAR").ToString.Trim))
+                txtBasvuruTarihi.EditValue = Con.StringToDate(reader("ADAYBASVURTAR").ToString.Trim)
                 ' Index 0 stands for False and index 1 for True. The radio items must stay in that
                 ' order for load and display to agree.
                 txtCinsiyet.SelectedIndex = If(CBool(reader("ADAYCINSIYET").ToString.Trim) = False, 0, 1)
-                txtdtDogumTarihi.EditValue = (Con.StringToDate(reader("ADAYDOGTAR").ToString.Trim))
+                txtdtDogumTarihi.EditValue = Con.StringToDate(reader("ADAYDOGTAR").ToString.Trim)
                 txtDogumYeri.Text = reader("ADAYDOGYER").ToString.Trim
-                txtCbMedeniHali.SelectedItem = (reader("ADAYMEDENIHAL").ToString.Trim)
+                txtCbMedeniHali.SelectedItem = reader("ADAYMEDENIHAL").ToString.Trim
                 txtRBEhliyet.SelectedIndex = If(CBool(reader("ADAYEHLIYETFLAG").ToString.Trim) = False, 0, 1)
-                txtEhliyetSinifi.SelectedItem = (reader("ADAYEHLIYETSINIF").ToString.Trim)
+                txtEhliyetSinifi.SelectedItem = reader("ADAYEHLIYETSINIF").ToString.Trim
                 txtCBbasvuruSekli.SelectedItem = reader("ADAYBASVURUSEKLI").ToString.Trim
                 txtRBEsDurumu.SelectedIndex = If(CBool(reader("ADAYESDURUM").ToString.Trim) = False, 0, 1)
                 txtEsinizMeslegi.Text = reader("ADAYESMESLEK").ToString.Trim
                 txtCocukSayisi.Text = reader("ADAYCOCUKSAY").ToString.Trim
-                txtAskerlikDurumu.SelectedItem = (reader("ADAYASKERLIKDURUM").ToString.Trim)
-                txtTecilTarihi.EditValue = (Con.StringToDate(reader("ADAYTECILTAR").ToString.Trim))
+                txtAskerlikDurumu.SelectedItem = reader("ADAYASKERLIKDURUM").ToString.Trim
+                txtTecilTarihi.EditValue = Con.StringToDate(reader("ADAYTECILTAR").ToString.Trim)
                 txtRBsabika.SelectedIndex = If(CBool(reader("ADAYSABIKAFLAG").ToString.Trim) = False, 0, 1)
                 txtSBozlukDurumu.SelectedIndex = If(CBool(reader("ADAYOZURFLAG").ToString.Trim) = False, 0, 1)
                 txtTelefon.EditValue = reader("ADAYTELNO").ToString.Trim
                 txtTelefon2.EditValue = reader("ADAYTELNO2").ToString.Trim
                 txtMail.Text = reader("ADAYEPOSTA").ToString.Trim
-                txtEviniz.SelectedItem = (reader("ADAYEVDURUM").ToString.Trim)
+                txtEviniz.SelectedItem = reader("ADAYEVDURUM").ToString.Trim
                 txtAdres.Text = reader("ADAYADRES").ToString.Trim
                 txtUcretBeklenti.EditValue = CDec(reader("ADAYUCRETBEKLENTI").ToString.Trim)
                 txtBasvurlanDepartman.EditValue = CInt(reader("ADAYBASVURUDEP").ToString.Trim)
