@@ -92,8 +92,8 @@ Public Class FrmListAday
 
     Private Sub FrmListAday_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
-            Dim Eventledger As New ObredexCommon.Obredex.Editors.SaveRestore(ObredexCommon.Islemler.LayoutPath, ObredexCommon.Islemler.KulKod)
-            Eventledger.EventObject(GridView1, Me.Name)
+            Dim set_save As New ObredexCommon.Obredex.Editors.SaveRestore(ObredexCommon.Islemler.LayoutPath, ObredexCommon.Islemler.KulKod)
+            set_save.EventObject(GridView1, Me.Name)
             Dim grd As New ObredexCommon.Obredex.Views.Grid(GridView1)
             grd.ListeAyar(50, True)
         Catch ex As Exception
