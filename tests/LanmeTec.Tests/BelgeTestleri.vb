@@ -1,7 +1,7 @@
 Imports System.IO
 Imports ObredexCommon
 
-''' <summary>The card's photos, personnel-file documents and documents folder (jobs 10–12).</summary>
+''' <summary>The card's photos, personnel-file documents and documents folder.</summary>
 <Collection("Ortam")>
 Public Class BelgeTestleri
     Private ReadOnly Ortam As Ortam

@@ -6,7 +6,7 @@ Imports DevExpress.XtraGrid
 Imports DevExpress.XtraGrid.Views.Grid
 Imports ObredexCommon
 
-''' <summary>The candidate card's jobs, driven as a user drives them.</summary>
+''' <summary>The candidate card, driven as a user drives it.</summary>
 <Collection("Ortam")>
 Public Class KartTestleri
     Private ReadOnly Ortam As Ortam

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 Imports ObredexCommon
 
-''' <summary>The candidate list (jobs 14, 15).</summary>
+''' <summary>The candidate list and its saved layout.</summary>
 <Collection("Ortam")>
 Public Class ListeTestleri
     Private ReadOnly Ortam As Ortam

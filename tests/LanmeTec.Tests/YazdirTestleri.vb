@@ -1,6 +1,6 @@
 Imports ObredexForms
 
-''' <summary>Printing the candidate's application form (job 13).</summary>
+''' <summary>Printing the candidate's application form.</summary>
 <Collection("Ortam")>
 Public Class YazdirTestleri
     Private ReadOnly Ortam As Ortam
